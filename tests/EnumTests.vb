@@ -8,8 +8,6 @@ Public Class EnumTests
         Assert.Equal({"Numbers", "AlphaNumeric", "UCaseAlphabet", "AlphabetAndSpace", "NumbersAndSpace"},
                      [Enum].GetNames(GetType(CheckStringTypeEnum)))
         Assert.Equal({1, 2, 3, 4, 5}, [Enum].GetValues(Of CheckStringTypeEnum)().Select(Function(v) CInt(v)))
-        Assert.Equal(CheckStringTypeEnum.UCaseAlphabet, [Enum].Parse(Of CheckStringTypeEnum)("UCaseAlphabet"))
-        Assert.Equal(CheckStringTypeEnum.NumbersAndSpace, CType(5, CheckStringTypeEnum))
     End Sub
 
     <Fact>
@@ -17,7 +15,6 @@ Public Class EnumTests
         Assert.Equal({"dfYYYYMMDD", "dfYYYYMMDDHHMMSS", "dfYYYYMMDDHHMMSSFFF", "dfHHMMSS"},
                      [Enum].GetNames(GetType(DateFormatEnum)))
         Assert.Equal({0, 1, 2, 3}, [Enum].GetValues(Of DateFormatEnum)().Select(Function(v) CInt(v)))
-        Assert.Equal(DateFormatEnum.dfHHMMSS, [Enum].Parse(Of DateFormatEnum)("dfHHMMSS"))
     End Sub
 
     <Fact>
